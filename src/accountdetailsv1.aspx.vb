@@ -125,6 +125,9 @@ Partial Public Class AccountDetails
 
         uxaccountdetailsGV.PageIndex = e.NewPageIndex
         Call BindAccountGrid()
+        Call checked_changed()
+        Call uxJointDetailLink_Load(sender, e)
+        Call uxNomineeDetailsLink_Load(sender, e)
     End Sub
 
     ''' <summary>
