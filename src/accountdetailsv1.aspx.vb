@@ -45,7 +45,11 @@ Partial Public Class AccountDetails
                 Pelravia.UserControls.MessageBox.Show(ex.Message)
             End Try
         End If
-        Call checked_changed()
+        Try
+            Call checked_changed()
+        Catch ex As Exception
+            Pelravia.UserControls.MessageBox.Show(ex.Message)
+        End Try
     End Sub
 #End Region
 #Region "Account Radio Selection"
