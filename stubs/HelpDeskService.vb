@@ -39,6 +39,11 @@ Public Class HelpDeskService
         Return result
     End Function
 
+    ' The filter that finds an account: by its id, within the org element.
+    Private Shared Function AccountFilter(ByVal accountId As Integer, ByVal orgElementId As Integer) As String
+        Return String.Format("AccountId = '{0}' AND OrgElementId = '{1}'", accountId, orgElementId)
+    End Function
+
     Public Function GetAccountList(ByVal orgElementId As Integer, ByVal clientId As Integer) As DataSet Implements IClient.GetAccountList
         Dim ds As New DataSet
         ds.Tables.Add(Rows("Account", String.Format("ClientId = '{0}' AND OrgElementId = '{1}'", clientId, orgElementId)))
@@ -48,9 +53,8 @@ Public Class HelpDeskService
     ' Table 0: the account with its client; table 1: its joint holders; table 2: its nominees.
     Public Function GetAccountDetails(ByVal orgElementId As Integer, ByVal accountId As Integer) As DataSet Implements IClient.GetAccountDetails
         Dim ds As New DataSet
-        Dim ofAccount As String = String.Format("AccountId = '{0}'", accountId)
-        ds.Tables.Add(Rows("Account", String.Format("{0} AND OrgElementId = '{1}'", ofAccount, orgElementId)))
-        If ds.Tables(0).Rows.Count = 0 Then ofAccount = "false"
+        ds.Tables.Add(Rows("Account", AccountFilter(accountId, orgElementId)))
+        Dim ofAccount As String = If(ds.Tables(0).Rows.Count = 0, "false", String.Format("AccountId = '{0}'", accountId))
         ds.Tables.Add(Rows("Joint", ofAccount))
         ds.Tables.Add(Rows("Nominee", ofAccount))
         Return ds
@@ -60,7 +64,7 @@ Public Class HelpDeskService
     Public Function GetAccountBasicDetails(ByVal accountId As Integer, ByVal orgElementId As Integer) As DataSet Implements IAppGlobal.GetAccountBasicDetails
         Dim basic As New DataTable("AccountBasicDetails")
         basic.Columns.Add("Value")
-        For Each row As DataRow In Data.Tables("Account").Select(String.Format("AccountId = '{0}' AND OrgElementId = '{1}'", accountId, orgElementId))
+        For Each row As DataRow In Data.Tables("Account").Select(AccountFilter(accountId, orgElementId))
             basic.Rows.Add(row("HeadId"))
             basic.Rows.Add(row("AccountTypeCode"))
         Next
