@@ -28,8 +28,13 @@ Partial Public Class AccountDetails
                         Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId = Request("oid")
 
                         Dim objAccountlistProxy As New MelleLio.WsHelpDesk.Proxy.AppGlobalClient
-                        objAcc = objAccountlistProxy.GetAccountBasicDetails(CType(Session("HelpDesk_AccountId"), Integer), CType(Request("oid"), Integer))
-                        objAccountlistProxy.Close()
+                        Try
+                            objAcc = objAccountlistProxy.GetAccountBasicDetails(CType(Session("HelpDesk_AccountId"), Integer), CType(Request("oid"), Integer))
+                            objAccountlistProxy.Close()
+                        Catch
+                            objAccountlistProxy.Abort()
+                            Throw
+                        End Try
                         Session.Add("HelpDesk_AccountHeadId", objAcc.Tables(0).Rows(0).Item(0).ToString)
                         Session.Add("HelpDesk_AccountTypeCode", objAcc.Tables(0).Rows(1).Item(0).ToString)
                     End If
@@ -39,8 +44,13 @@ Partial Public Class AccountDetails
                     Pelravia.UserControls.MessageBox.Show(Request("Msg"))
                 End If
                 objClientProxy = New MelleLio.WsHelpDesk.Proxy.ClientClient
-                objDs = objClientProxy.GetAccountDetails(CType(Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId, Integer), CType(Session("HelpDesk_AccountId"), Integer))
-                objClientProxy.Close()
+                Try
+                    objDs = objClientProxy.GetAccountDetails(CType(Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId, Integer), CType(Session("HelpDesk_AccountId"), Integer))
+                    objClientProxy.Close()
+                Catch
+                    objClientProxy.Abort()
+                    Throw
+                End Try
             Catch ex As Exception
                 Pelravia.UserControls.MessageBox.Show(ex.Message)
             End Try
@@ -65,8 +75,13 @@ Partial Public Class AccountDetails
             Dim idq As HiddenField = CType(uxaccountdetailsGV.Rows(i).Cells(0).FindControl("hidgridaccountId"), HiddenField)
             If uxselRadio.Checked = True Then
                 Dim objClientProxy As New MelleLio.WsHelpDesk.Proxy.ClientClient
-                objdst = objClientProxy.GetAccountDetails(CType(Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId, Integer), CType(idq.Value, Integer))
-                objClientProxy.Close()
+                Try
+                    objdst = objClientProxy.GetAccountDetails(CType(Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId, Integer), CType(idq.Value, Integer))
+                    objClientProxy.Close()
+                Catch
+                    objClientProxy.Abort()
+                    Throw
+                End Try
                 Me.ViewState.Add("accountId", idq.Value)
                 Dim Acttypeno As Integer = CType(objdst.Tables(0).Rows(0).Item("AccountTypeCode").ToString, Integer)
                 uxAccountdetailPnl.Visible = True
