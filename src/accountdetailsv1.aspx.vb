@@ -72,17 +72,17 @@ Partial Public Class AccountDetails
         Dim objdst As New DataSet
         For i As Integer = 0 To uxaccountdetailsGV.Rows.Count - 1
             Dim uxselRadio As RadioButton = CType(uxaccountdetailsGV.Rows(i).Cells(0).FindControl("uxselectrdo"), RadioButton)
-            Dim idq As HiddenField = CType(uxaccountdetailsGV.Rows(i).Cells(0).FindControl("hidgridaccountId"), HiddenField)
+            Dim hidAccountId As HiddenField = CType(uxaccountdetailsGV.Rows(i).Cells(0).FindControl("hidgridaccountId"), HiddenField)
             If uxselRadio.Checked = True Then
                 Dim objClientProxy As New MelleLio.WsHelpDesk.Proxy.ClientClient
                 Try
-                    objdst = objClientProxy.GetAccountDetails(CType(Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId, Integer), CType(idq.Value, Integer))
+                    objdst = objClientProxy.GetAccountDetails(CType(Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId, Integer), CType(hidAccountId.Value, Integer))
                     objClientProxy.Close()
                 Catch
                     objClientProxy.Abort()
                     Throw
                 End Try
-                Me.ViewState.Add("accountId", idq.Value)
+                Me.ViewState.Add("accountId", hidAccountId.Value)
                 Dim Acttypeno As Integer = CType(objdst.Tables(0).Rows(0).Item("AccountTypeCode").ToString, Integer)
                 uxAccountdetailPnl.Visible = True
                 If Val(Decimal.Parse(CStr(objdst.Tables(0).Rows(0).Item("Balance"))).ToString("#0.00")) > 0 Then
