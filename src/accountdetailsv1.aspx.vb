@@ -27,12 +27,12 @@ Partial Public Class AccountDetails
                         Session.Add("HelpDesk_AccountId", Request("aid"))
                         Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId = Request("oid")
 
-                        Dim objAccountlistProxy As New MelleLio.WsHelpDesk.Proxy.AppGlobalClient
+                        Dim objAppGlobalProxy As New MelleLio.WsHelpDesk.Proxy.AppGlobalClient
                         Try
-                            objAcc = objAccountlistProxy.GetAccountBasicDetails(CType(Session("HelpDesk_AccountId"), Integer), CType(Request("oid"), Integer))
-                            objAccountlistProxy.Close()
+                            objAcc = objAppGlobalProxy.GetAccountBasicDetails(CType(Session("HelpDesk_AccountId"), Integer), CType(Request("oid"), Integer))
+                            objAppGlobalProxy.Close()
                         Catch
-                            objAccountlistProxy.Abort()
+                            objAppGlobalProxy.Abort()
                             Throw
                         End Try
                         Session.Add("HelpDesk_AccountHeadId", objAcc.Tables(0).Rows(0).Item(0).ToString)
